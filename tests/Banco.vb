@@ -15,6 +15,7 @@ Module Banco
 
     Public Cartella As String
     Private X_Qrz As Process
+    Private X_Err_Dialogo As Exception
 
     Public Sub Esegui(ByVal X_Test As Action)
         Dim X_Err As Exception = Nothing
@@ -22,6 +23,7 @@ Module Banco
                                        Try
                                            Prepara()
                                            X_Test()
+                                           If X_Err_Dialogo IsNot Nothing Then Throw X_Err_Dialogo
                                        Catch ex As Exception
                                            X_Err = ex
                                        Finally
@@ -49,6 +51,7 @@ Module Banco
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, X_File), Path.Combine(Cartella, X_File))
         Next
         AppDomain.CurrentDomain.SetData("DataDirectory", Cartella)
+        X_Err_Dialogo = Nothing
         X_Qrz_is_Online = False
         X_Tim_Aut = True
         X_Sugg_Call = False
@@ -87,6 +90,12 @@ Module Banco
             "VALUES (@p0, 'Anna', 'F', 'att@example.org', 'Italy', 'JN61FW', 'Y', 'Y', @p1, '_248', 'Lazio', '00100', 'Roma', 'Faro 1', 'RM', @p2, 3, 3)", X_Call, Anno, X_Prog)
     End Sub
 
+    ''' <summary>Changes a line of the copy's settings.</summary>
+    Public Sub Imposta(ByVal X_Key As String, ByVal X_Value As String)
+        Dim X_Ini As String = Path.Combine(Cartella, "Cota2023.ini")
+        File.WriteAllLines(X_Ini, File.ReadAllLines(X_Ini).Select(Function(l) If(l.StartsWith(X_Key & "="), X_Key & "=" & X_Value, l)))
+    End Sub
+
     ''' <summary>Starts the program's main window with this year's registration, as a user finds it.</summary>
     Public Sub Avvia()
         Sql("Cota_Log", "UPDATE TAB_REGI SET CALL_REG = 'IZ0AAA', OPER_REG = 'Paolo', ABI_YEAR = @p0", Anno)
@@ -123,14 +132,27 @@ Module Banco
         GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(X_Dgv, {New DataGridViewCellEventArgs(X_Col, X_Row)})
     End Sub
 
-    ''' <summary>Runs X_Azione on the first visible form of type T once it is open (a modal dialog).</summary>
+    ''' <summary>A click on a control without PerformClick (a label).</summary>
+    Public Sub Clic(ByVal X_Ctl As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(X_Ctl, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Runs X_Azione on the first visible form of type T once it is open (a modal dialog). A failure is
+    ''' kept for the test and closes the dialog.
+    ''' </summary>
     Public Sub Quando_Aperto(Of T As Form)(ByVal X_Azione As Action(Of T))
         Dim X_Tim As New System.Windows.Forms.Timer() With {.Interval = 100}
         AddHandler X_Tim.Tick, Sub()
                                    Dim X_F As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(f) f.Visible)
                                    If X_F Is Nothing Then Exit Sub
                                    X_Tim.Stop()
-                                   X_Azione(X_F)
+                                   Try
+                                       X_Azione(X_F)
+                                   Catch ex As Exception
+                                       X_Err_Dialogo = ex
+                                       X_F.Dispose()
+                                   End Try
                                End Sub
         X_Tim.Start()
     End Sub
