@@ -552,7 +552,9 @@ Partial Public Class Frm_Log_Hunt
     End Sub
 
     Private Sub Controllo_Qrg()
-
+        ' I kHz dopo la virgola sono altre cifre decimali: 14.074,5 vale 14.0745 MHz.
+        Dim X_Qrg As Double = Val((lbl_Mh.Text & "." & Txt_Qrg_K.Text).Replace(",", ""))
+        If X_Qrg < Val(X_Qrg_In) Or X_Qrg > Val(X_Qrg_End) Then X_Error = True
     End Sub
 
     Private Sub Lbl_H_L_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Lbl_H_L.Click

@@ -4,6 +4,7 @@ Partial Public Class Frm_Log_Hunt
     Inherits System.Windows.Forms.Form
 
     Private Sub Assegna_Value()    'Assegna Dati Prima Di inserimento
+        X_Tim_Am = Not X_Tim_Aut    'Ora manuale quando i tasti A/M hanno tolto quella automatica
         ' Every slot starts empty, so slots that no branch assigns (23, 27 to 30, and 7 when
         ' X_Tim_Am is set) are stored as "".
         For i = 0 To 35

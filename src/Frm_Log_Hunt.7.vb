@@ -248,11 +248,10 @@ Partial Public Class Frm_Log_Hunt
                 Lbl_Prg_YN.Text = X_Value_Attiv(13)             'Codice programma
                 X_Code_Prog_Use = X_Value_Attiv(14)              'Codice programma
                 Lbl_Cod_St.Text = X_Value_Attiv(15)             'Codice Attivatore
-                ' This assigns the text of slot 16 to an Integer, so the slot must hold numeric
-                ' text. After a lookup that found nothing it holds an empty string, which does not
-                ' convert.
-                X_Cod_Point = X_Value_Attiv(16)                 'Codice Punti
-                X_Pun_Cod_Use = X_Value_Attiv(16)               'Codice Punti
+                ' After a lookup that found nothing slot 16 holds an empty string, which Val turns
+                ' into 0, so the unknown-call warning can follow.
+                X_Cod_Point = Val(X_Value_Attiv(16))            'Codice Punti
+                X_Pun_Cod_Use = Val(X_Value_Attiv(16))          'Codice Punti
             Case 1
                 Lbl_Cod_St.Text = X_Value_Attiv(15)             'Codice Attivatore
         End Select
