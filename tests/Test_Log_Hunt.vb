@@ -11,6 +11,16 @@ Public Class Test_Log_Hunt
         F.btn_Sav_Hu.PerformClick()
     End Sub
 
+    ''' <summary>The log with two contacts saved, IQ1AAA then IQ1BBB.</summary>
+    Private Shared Function Due_Qso() As Frm_Log_Hunt
+        Attivatore("IQ1AAA")
+        Attivatore("IQ1BBB")
+        Dim F As Frm_Log_Hunt = Apri_Log()
+        Collega(F, "IQ1AAA")
+        Collega(F, "IQ1BBB")
+        Return F
+    End Function
+
     Private Shared Function Qso() As DataTable
         Return Sql("Cota_Log", "SELECT * FROM LOG_HUN ORDER BY ID_Q")
     End Function
@@ -128,11 +138,7 @@ Public Class Test_Log_Hunt
     <Fact>
     Public Sub Selecting_a_contact_loads_it_and_allows_delete_on_the_last_one_only()
         Esegui(Sub()
-                   Attivatore("IQ1AAA")
-                   Attivatore("IQ1BBB")
-                   Dim F As Frm_Log_Hunt = Apri_Log()
-                   Collega(F, "IQ1AAA")
-                   Collega(F, "IQ1BBB")
+                   Dim F As Frm_Log_Hunt = Due_Qso()
                    Clic(F.Dgv_Log_H, 1, 0)
                    Assert.Equal("IQ1AAA", F.txt_Cerc_Hu.Text)
                    Assert.Equal(Qso().Rows(0)("ID_Q").ToString(), F.Lbl_Id.Text)
@@ -149,11 +155,7 @@ Public Class Test_Log_Hunt
     <Fact>
     Public Sub Delete_removes_the_last_contact_and_steps_the_progressive_back()
         Esegui(Sub()
-                   Attivatore("IQ1AAA")
-                   Attivatore("IQ1BBB")
-                   Dim F As Frm_Log_Hunt = Apri_Log()
-                   Collega(F, "IQ1AAA")
-                   Collega(F, "IQ1BBB")
+                   Dim F As Frm_Log_Hunt = Due_Qso()
                    Clic(F.Dgv_Log_H, 1, 1)
                    F.btn_Del_Hu.PerformClick()
                    F.btn_Sav_Hu.PerformClick()
@@ -167,11 +169,7 @@ Public Class Test_Log_Hunt
     <Fact>
     Public Sub Annul_keeps_the_contact_marked_with_no_points()
         Esegui(Sub()
-                   Attivatore("IQ1AAA")
-                   Attivatore("IQ1BBB")
-                   Dim F As Frm_Log_Hunt = Apri_Log()
-                   Collega(F, "IQ1AAA")
-                   Collega(F, "IQ1BBB")
+                   Dim F As Frm_Log_Hunt = Due_Qso()
                    Clic(F.Dgv_Log_H, 1, 0)
                    F.Btn_Ann.PerformClick()
                    F.btn_Sav_Hu.PerformClick()
