@@ -10,10 +10,12 @@ Public Class Frm_Main
     Private X_Con_Dbl As New SqlCeConnection("Data Source=|DataDirectory|\Cota_Log.sdf;Password=YOUR_DB_PASSWORD")
     Private X_Cmd As SqlCeCommand
     Private X_Reg_Year As Integer
+    Private X_Reg_Gen, X_Reg_Country, X_Reg_Ema As String
 
     Private Sub Frm_Main_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
 
         Call Legge_Dat_Ini()
+        X_Agg_Num = My.Application.Info.Version.ToString()
         Call Tim_Utc_Tick(sender, e)
         Tim_Utc.Start()
 
@@ -24,6 +26,7 @@ Public Class Frm_Main
             Call Legge_Regis()
         End If
 
+        If X_Reg_Year = X_Year Then Call Assegna_Log_In_Uso()
         Call Legge_Log_In_Uso()
 
     End Sub
@@ -46,16 +49,36 @@ Public Class Frm_Main
 
     Private Sub Legge_Regis()
 
-        X_Cmd = New SqlCeCommand("SELECT CALL_REG,OPER_REG,ABI_YEAR FROM TAB_REGI", X_Con_Dbl)
+        X_Cmd = New SqlCeCommand("SELECT CALL_REG,OPER_REG,GEN_MF,COUNTRY,EMAIL,ABI_YEAR FROM TAB_REGI", X_Con_Dbl)
         If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
         Dim X_Reader As SqlCeDataReader = X_Cmd.ExecuteReader()
 
         While X_Reader.Read
             X_Reg_User = X_Reader("CALL_REG").ToString()
             X_Reg_Ope = X_Reader("OPER_REG").ToString()
+            X_Reg_Gen = X_Reader("GEN_MF").ToString()
+            X_Reg_Country = X_Reader("COUNTRY").ToString()
+            X_Reg_Ema = X_Reader("EMAIL").ToString()
             X_Reg_Year = CInt(X_Reader("ABI_YEAR"))
         End While
         X_Reader.Close()
+
+    End Sub
+
+    ''' <summary>
+    ''' Il log in uso senza nominativo prende quello registrato, con operatore, generazione, paese ed e-mail.
+    ''' </summary>
+    Private Sub Assegna_Log_In_Uso()
+
+        X_Cmd = New SqlCeCommand("UPDATE ELEN_LOG SET CALL_LOG = @CALL, OPER_LOG = @OPER, LOG_GEN = @GEN, LOG_COUNTRY = @COUNTRY, EMAIL = @EMAIL " _
+                               & "WHERE LOG_IN_USO = 'Y' AND (CALL_LOG IS NULL OR CALL_LOG = '')", X_Con_Dbl)
+        X_Cmd.Parameters.AddWithValue("@CALL", X_Reg_User)
+        X_Cmd.Parameters.AddWithValue("@OPER", X_Reg_Ope)
+        X_Cmd.Parameters.AddWithValue("@GEN", X_Reg_Gen)
+        X_Cmd.Parameters.AddWithValue("@COUNTRY", X_Reg_Country)
+        X_Cmd.Parameters.AddWithValue("@EMAIL", X_Reg_Ema)
+        If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
+        X_Cmd.ExecuteNonQuery()
 
     End Sub
 

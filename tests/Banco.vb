@@ -35,6 +35,12 @@ Module Banco
         X_Thread.SetApartmentState(ApartmentState.STA)
         X_Thread.Start()
         X_Thread.Join()
+        ' The QRZ stand-in lives only as long as the test that started it.
+        If X_Qrz IsNot Nothing Then
+            X_Qrz.Kill()
+            X_Qrz.WaitForExit()
+            X_Qrz = Nothing
+        End If
         If X_Err IsNot Nothing Then Throw New Exception(X_Err.ToString(), X_Err)
     End Sub
 
@@ -157,12 +163,11 @@ Module Banco
         X_Tim.Start()
     End Sub
 
-    ''' <summary>The QRZ stand-in from stubs/, started once on the port of the shipped settings.</summary>
+    ''' <summary>The QRZ stand-in from stubs/, started on the port of the shipped settings.</summary>
     Public Sub Avvia_Qrz()
         If X_Qrz IsNot Nothing Then Exit Sub
         X_Qrz = Process.Start(New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "QrzServer.exe") & """ 8077") With {.UseShellExecute = False, .RedirectStandardOutput = True})
         X_Qrz.StandardOutput.ReadLine()
-        AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() X_Qrz.Kill()
     End Sub
 
 End Module

@@ -7,13 +7,13 @@ Public Class Test_Moduli
                    Sql("Cota_Log", "UPDATE ELEN_LOG SET LOG_COD_TIP = 1, LOG_CLASS_CODE = 'CW'")
                    Sql("Cota_Log", "INSERT INTO LOG_ATT (LOG_QSO_PROG, LOG_QSO_CALL, LOG_QSO_OPER, LOG_DATE, LOG_T_IN, LOG_BAND, LOG_MODE, LOG_NUM, LOG_QSO_POINT, " &
                        "LOG_CALL_USE, LOG_QSO_QRG, LOG_QSO_PROG_SEND, LOG_QSO_YEAR, LOG_QSO_RST_TX, LOG_QSO_RST_RX, LOG_QSO_JOLLY, LOG_QSO_ANN) " &
-                       "VALUES (4, 'IK0HUN', 'Ugo', '03/02/2026', '09:05:30', '40m', 'CW', 1, 2, '', '7.030', 9, @p0, '599', '579', 'Y', 'N')", Anno)
+                       "VALUES (4, 'IK0HUN', 'Ugo', '03/02/2026', '09:05:30', '40m', 'CW', 1, 2, 'IZ0AAA', '7.030', 9, @p0, '599', '579', 'Y', 'N')", Anno)
                    Avvia()
                    Save_Cabrillo()
                    Dim X_Cab() As String = File.ReadAllLines(Path.Combine(Cartella, "Logs", "Log1_CA.cab"))
                    Assert.Equal(1, X_Log_Tipe)
                    Assert.Contains("CATEGORY-MODE: CW", X_Cab)
-                   Assert.Contains("QSO: " & vbTab & "7030" & vbTab & "40m" & vbTab & "CW" & vbTab & "2026-02-03" & vbTab & "090530" & vbTab & vbTab & "599" & vbTab & "4" & vbTab & "IK0HUN" & vbTab & "579" & vbTab & "2J" & vbTab, X_Cab)
+                   Assert.Contains("QSO: " & vbTab & "7030" & vbTab & "40m" & vbTab & "CW" & vbTab & "2026-02-03" & vbTab & "090530" & vbTab & "IZ0AAA" & vbTab & "599" & vbTab & "4" & vbTab & "IK0HUN" & vbTab & "579" & vbTab & "2J" & vbTab, X_Cab)
                End Sub)
     End Sub
 

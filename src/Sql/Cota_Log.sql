@@ -43,6 +43,11 @@ CREATE TABLE DIR_ATT (
   STATE NVARCHAR(50), CAP NVARCHAR(10), CITY NVARCHAR(50), INDIR NVARCHAR(100), PROV_SIG NVARCHAR(10),
   CODE_PROG NVARCHAR(1), CODE_ATTIV INTEGER, CODE_POINT INTEGER
 );
+-- Attivatori di esempio (inventati), abilitati per l'anno della build.
+INSERT INTO DIR_ATT VALUES
+  ('IQ9ZZC', 'Rosa', 'F', 'iq9zzc@example.org', 'Italy', 'JM77NN', 'Y', 'Y', CAST(strftime('%Y', 'now') AS INTEGER), '_248', 'Sicilia', '95100', 'Catania', 'Via Etnea 5', 'CT', 'N', 3, 3),
+  ('IQ8ZZD', 'Franco', 'M', 'iq8zzd@example.org', 'Italy', 'JN70EU', 'Y', 'Y', CAST(strftime('%Y', 'now') AS INTEGER), '_248', 'Campania', '80100', 'Napoli', 'Via Toledo 9', 'NA', 'Y', 3, 3),
+  ('F9ZZE', 'Pierre', 'M', 'f9zze@example.org', 'France', 'JN18EU', 'Y', 'Y', CAST(strftime('%Y', 'now') AS INTEGER), '_227', 'Ile-de-France', '75001', 'Paris', 'Rue de Rivoli 3', '', 'N', 3, 3);
 
 CREATE TABLE TAB_MODE (COD_CLASS NVARCHAR(5), MODE NVARCHAR(10), ABI_GEN NVARCHAR(1));
 INSERT INTO TAB_MODE VALUES
@@ -89,3 +94,5 @@ CREATE TABLE TAB_REGI (
 INSERT INTO TAB_REGI VALUES ('', '', '', '', '0', '', 0);
 
 CREATE TABLE TAB_OPE (NOME NVARCHAR(50), GEN_COD NVARCHAR(5), LANG_VAL INTEGER);
+-- Nomi di esempio con il codice di generazione.
+INSERT INTO TAB_OPE VALUES ('Mario', 'M', 0), ('Lucia', 'F', 0), ('Paolo', 'M', 0), ('Anna', 'F', 0);
