@@ -143,6 +143,7 @@ Partial Public Class Frm_Log_Hunt
             Dim Col_Ver As Color = Color.Lime
             Dim Br As System.Drawing.Drawing2D.LinearGradientBrush = New System.Drawing.Drawing2D.LinearGradientBrush(New Point(0, 0), New Point(0, Me.Height), Col_Ara, Col_Ver)
             e.Graphics.FillRectangle(Br, 0, 0, Me.Width, Me.Height)
+            Br.Dispose()
         End If
     End Sub
 
@@ -434,9 +435,9 @@ Partial Public Class Frm_Log_Hunt
             Carica_Punti_Gen()
             Assegna_Punti()
             If X_Error Then
-                ' The second lookup uses the part after the slash only when X_Stroke_Num is 1;
-                ' otherwise the same X_Rice is looked up again.
-                If X_Stroke_Num = 1 Then
+                ' The second lookup uses the part after the slash only when X_Stroke_Num is 1 and
+                ' the text has a slash; otherwise the same X_Rice is looked up again.
+                If X_Stroke_Num = 1 And UBound(X_Div) > 0 Then
                     X_Rice = X_Div(1)
                 End If
                 Legge_Attivator()
@@ -451,7 +452,6 @@ Partial Public Class Frm_Log_Hunt
                     lbl_Avv_Hu.Visible = True
                     Exit Sub
                 End If
-                Exit Sub
             End If
             Controllo_Log()
             ' A duplicate keeps Save disabled and shows the existing log number from

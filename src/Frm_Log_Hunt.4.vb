@@ -355,8 +355,6 @@ Partial Public Class Frm_Log_Hunt
         X_Dupe = False
         Crea_Sql(9)
         X_Cmd_C = New SqlCeCommand(X_Sql(9), X_Con_Dbl)
-        Clipboard.Clear()
-        Clipboard.SetText(X_Sql(9))
 
         Dim reader1 As SqlCeDataReader
 
@@ -377,6 +375,7 @@ Partial Public Class Frm_Log_Hunt
             X_Dupe = True
 
         End While
+        reader1.Close()
 
     End Sub
 
@@ -405,6 +404,7 @@ Partial Public Class Frm_Log_Hunt
             Txt_Stat.Text = (reader_Country("STATE")).ToString
 
         End While
+        reader_Country.Close()
     End Sub
 
 
@@ -425,6 +425,7 @@ Partial Public Class Frm_Log_Hunt
             X_Tot = (reader2("X_TOT")).ToString
 
         End While
+        reader2.Close()
 
         ' An empty or missing total counts as zero, so CInt is never called on "".
         If X_Tot = "0" Or X_Tot = "" Then
@@ -484,6 +485,7 @@ Partial Public Class Frm_Log_Hunt
             cmb_Mod_Hu.Items.Add((reader_Mod("MODE")).ToString)
 
         End While
+        reader_Mod.Close()
 
         ' The default mode is set after the list is refilled, because Items.Clear would otherwise
         ' drop the selection.
@@ -506,6 +508,7 @@ Partial Public Class Frm_Log_Hunt
             cmb_Band_Hu.Items.Add((reader_Band("BANDA")).ToString)
 
         End While
+        reader_Band.Close()
 
         cmb_Band_Hu.Text = X_Pref_Us(4)
 

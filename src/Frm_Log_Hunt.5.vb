@@ -403,8 +403,6 @@ Partial Public Class Frm_Log_Hunt
 
 
                 Me.Activate()
-            Else
-                X_Last_Char = ""
             End If
 
 

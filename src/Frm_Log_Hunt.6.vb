@@ -354,7 +354,7 @@ Partial Public Class Frm_Log_Hunt
                 ' 0 even when the row is yellow.
                 Dgv_Log_H.Rows(k).Cells(0).Style.BackColor = Color.MediumTurquoise
             Else
-                Dgv_Log_H.Rows(k).Cells(0).Style.BackColor = Color.White
+                Dgv_Log_H.Rows(k).Cells(0).Style.BackColor = Color.Empty
             End If
         Next
 
@@ -380,7 +380,7 @@ Partial Public Class Frm_Log_Hunt
                 Dgv_Log_Hu_W.Rows(k).Cells(0).Style.BackColor = Color.MediumTurquoise
             Else
                 ' Resets cell 0 when the Jolly flag is cleared.
-                Dgv_Log_Hu_W.Rows(k).Cells(0).Style.BackColor = Color.White
+                Dgv_Log_Hu_W.Rows(k).Cells(0).Style.BackColor = Color.Empty
             End If
         Next
 

@@ -21,10 +21,10 @@ Partial Public Class Frm_Log_Hunt
         For X_Ind_Tbe As Integer = 0 To 20                      'Inizializza il vettore a spazi 
             X_Value_Attiv(X_Ind_Tbe) = ""                       'Inizializzazione alla stringa
         Next
-        ' X_Stroke_Num decides how many "/" parts are tried. It must not exceed the number of "/"
-        ' in txt_Cerc_Hu.Text, or String_Call_Rem(n) is read past its end. Any value other than 0,
-        ' 1 or 2 runs no lookup: every X_Value_Attiv slot stays empty, and X_Error and X_At_Ok
-        ' keep their previous values.
+        ' X_Stroke_Num decides how many "/" parts are tried. With 1 and no "/" only the whole text
+        ' is tried; 2 must not exceed the number of "/" in txt_Cerc_Hu.Text, or String_Call_Rem(n)
+        ' is read past its end. Any value other than 0, 1 or 2 runs no lookup: every X_Value_Attiv
+        ' slot stays empty, and X_Error and X_At_Ok keep their previous values.
         Select Case X_Stroke_Num                                'Determina la lunghezza del vettore
             Case 0                                              ' Vettore nullo
                 X_Rice = Trim(txt_Cerc_Hu.Text)                      'Inserisce il richiamo semplificato in variabile
@@ -66,6 +66,7 @@ Partial Public Class Frm_Log_Hunt
                     X_At_Ok = True                                  'Attivatore OK
                     X_Error = False                             'Esce dalla modalita errore
                 Loop
+                Drd_Call_Sour.Close()
             ' With one "/" the parts are tried in order, and the first part that returns rows
             ' wins. For "AAA/BBB" the lookup runs on "AAA", and on "BBB" only if "AAA" found
             ' nothing. Unlike the case without "/", the parts are not trimmed.
@@ -99,7 +100,8 @@ Partial Public Class Frm_Log_Hunt
                     X_At_Ok = True                                  'Attivatore OK
                     X_Error = False                             'Esce dalla modalita errore
                 Loop
-                If X_Error = True Then                          'Se in modalita errore
+                Drd_Call_Att_Tre.Close()
+                If X_Error = True And UBound(String_Call_Rem) > 0 Then 'Se in modalita errore
                     X_Rice = String_Call_Rem(1)                 'Inserisce il richiamo semplificato in variabile
                     Crea_Sql(1)                                 'Crea il codice sql per il nominativo con il nuovo attivatore
                     X_Cmd_C = New SqlCeCommand(X_Sql(1), X_Con_Dbl) 'Crea il Command
@@ -128,6 +130,7 @@ Partial Public Class Frm_Log_Hunt
                         X_At_Ok = True                                  'Attivatore OK
                         X_Error = False                             'Esce dalla modalita errore
                     Loop
+                    Drd_Call_Att_Qua.Close()
                 End If
             ' With two "/" up to three lookups run, each only while X_Error is still True. For
             ' "AAA/BBB/CCC" the order is "AAA", then "BBB", then "CCC", and the first hit ends the
@@ -162,6 +165,7 @@ Partial Public Class Frm_Log_Hunt
                     X_At_Ok = True                                  'Attivatore OK
                     X_Error = False                             'Esce dalla modalita errore
                 Loop
+                Drd_Call_Att_Cin.Close()
                 If X_Error = True Then                          'Se in modalita errore
                     X_Rice = String_Call_Rem(1)                 'Inserisce il richiamo semplificato in variabile
                     Crea_Sql(1)                                 'Crea il codice sql per il nominativo senza attivatore
@@ -191,6 +195,7 @@ Partial Public Class Frm_Log_Hunt
                         X_At_Ok = True                                  'Attivatore OK
                         X_Error = False                             'Esce dalla modalita errore
                     Loop
+                    Drd_Call_Att_Cin.Close()
                 End If
                 If X_Error = True Then                          'Se in modalita errore
                     X_Rice = String_Call_Rem(2)                 'Inserisce il richiamo semplificato in variabile
@@ -221,6 +226,7 @@ Partial Public Class Frm_Log_Hunt
                         X_At_Ok = True                                  'Attivatore OK
                         X_Error = False                             'Esce dalla modalita errore
                     Loop
+                    Drd_Call_Att_Sei.Close()
                 End If
         End Select                                              'Uscita    
     End Sub                                                     'Uscita

@@ -150,6 +150,12 @@ Public Class Test_Log_Hunt
                    Clic(F.Dgv_Log_H, 1, 1)
                    Assert.Equal("IQ1BBB", F.txt_Cerc_Hu.Text)
                    Assert.True(F.btn_Del_Hu.Enabled)
+                   ' A contact whose activator is no longer enabled, selected after a call with a slash.
+                   F.btn_Clea_Hu.PerformClick()
+                   Sql("Cota_Log", "UPDATE DIR_ATT SET ABIL_ATT = 'N' WHERE CALL = 'IQ1BBB'")
+                   Collega(F, "IQ1AAA/P")
+                   Clic(F.Dgv_Log_H, 1, 1)
+                   Assert.Equal("IQ1BBB", F.txt_Cerc_Hu.Text)
                End Sub)
     End Sub
 
