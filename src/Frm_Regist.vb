@@ -26,6 +26,8 @@ Public Class Frm_Regist
 
 
     Private Sub Frm_Regist_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        X_Con_Dbl.Close()
+        X_Con_Dbb.Close()
         Me.Dispose()
     End Sub
 
@@ -150,6 +152,7 @@ Public Class Frm_Regist
                                                                                    X_ClrTop,
                                                                                    X_ClrBottom)
             e.Graphics.FillRectangle(X_Grad_Back1, 0, 0, Me.Width, Me.Height)
+            X_Grad_Back1.Dispose()
 
 
         End If
@@ -403,6 +406,7 @@ Public Class Frm_Regist
             X_Error = False
 
         End While
+        X_Reader.Close()
 
     End Sub
 
@@ -430,6 +434,7 @@ Public Class Frm_Regist
             X_Error = False
 
         End While
+        X_Reader.Close()
 
 
 
@@ -479,6 +484,7 @@ Public Class Frm_Regist
         While X_Reader.Read
             Txt_Gen.Text = X_Reader("GEN_COD").ToString()
         End While
+        X_Reader.Close()
         ' After an online lookup error, X_Regis_Call is not set and the search box stays enabled.
         If X_Err_Qrz Then Exit Sub
 

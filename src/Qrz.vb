@@ -60,6 +60,7 @@ Module Qrz
             End If
 
         Catch ex As Exception
+            If X_Strm IsNot Nothing Then X_Strm.Close()
             MessageBox.Show(ex.Message, "XML Error")
             X_Err_Qrz = True
             X_Err_St_Qrz = My.Resources.ResourceManager.GetString("String" & Trim(Str(114 + X_Lang_Value)))
@@ -124,6 +125,7 @@ Module Qrz
             X_Error = False
 
         Catch ex As Exception
+            If X_Strm IsNot Nothing Then X_Strm.Close()
             X_Err_Qrz = True
             X_Err_St_Qrz = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(136 + X_Lang_Value)))
             Return
