@@ -42,6 +42,8 @@ Module Mod_Punti
             X_Point_Hunt(5) = Rd("PU_HU_DIG_J").ToString
 
         End While
+        Rd.Close()
+        X_Con_Dbg.Close()
 
     End Sub
 

@@ -161,10 +161,10 @@ Module Mod_Save_Log
         X_S_Cabril(4) = "NAME: " & X_Ope_Use & " - Resp. " & X_Ope_Resp
         X_S_Cabril(5) = "ADDRESS: "
         X_S_Cabril(6) = "ADDRESS-POSTALCODE: "
-        X_S_Cabril(6) = "ADDRESS-CITY: "
-        X_S_Cabril(7) = "ADDRESS-STATE-PROVINCE: "
-        X_S_Cabril(8) = "ADDRESS-COUNTRY: " & X_Country_Use
-        X_S_Cabril(9) = "CATEGORY-OPERATOR: SINGLE-OP"
+        X_S_Cabril(7) = "ADDRESS-CITY: "
+        X_S_Cabril(8) = "ADDRESS-STATE-PROVINCE: "
+        X_S_Cabril(9) = "ADDRESS-COUNTRY: " & X_Country_Use
+        X_S_Cabril(10) = "CATEGORY-OPERATOR: SINGLE-OP"
 
         ' "0" stays when X_Cod_Use is none of the listed codes; D1 and FT both map to DIGIT.
         X_Mode_Cabril = "0"
@@ -180,29 +180,29 @@ Module Mod_Save_Log
             Case "FT"
                 X_Mode_Cabril = "DIGIT"
         End Select
-        X_S_Cabril(10) = "CATEGORY-MODE: " & X_Mode_Cabril
-        X_S_Cabril(11) = "CATEGORY-BAND:  All"
-        X_S_Cabril(12) = "X-POINT: " & X_Pun_Cod_Use
-        X_S_Cabril(13) = "X-QSO: " & X_Prog_Use & " " & X_Prog_Send
-        X_S_Cabril(14) = "CLAIMED-SCORE: " & X_Score_Log.ToString
+        X_S_Cabril(11) = "CATEGORY-MODE: " & X_Mode_Cabril
+        X_S_Cabril(12) = "CATEGORY-BAND:  All"
+        X_S_Cabril(13) = "X-POINT: " & X_Pun_Cod_Use
+        X_S_Cabril(14) = "X-QSO: " & X_Prog_Use & " " & X_Prog_Send
+        X_S_Cabril(15) = "CLAIMED-SCORE: " & X_Score_Log.ToString
 
-        X_S_Cabril(15) = "EMAIL: " & Trim(X_Ema_Use) & " - Resp. " & X_Ema_Resp_Use
-        X_S_Cabril(16) = "SOAPBOX: Log Name: " & X_Log_Name_Use
+        X_S_Cabril(16) = "EMAIL: " & Trim(X_Ema_Use) & " - Resp. " & X_Ema_Resp_Use
+        X_S_Cabril(17) = "SOAPBOX: Log Name: " & X_Log_Name_Use
         ' The typed comment is used only while the send form is shown; otherwise a fixed text is
         ' written.
         If Frm_Send_Log.Visible = True Then
-            X_S_Cabril(17) = "SOAPBOX: Comment " & Frm_Send_Log.Rtb_Comm.Text
+            X_S_Cabril(18) = "SOAPBOX: Comment " & Frm_Send_Log.Rtb_Comm.Text
         Else
-            X_S_Cabril(17) = "SOAPBOX: Comment Salvataggio da programma"
+            X_S_Cabril(18) = "SOAPBOX: Comment Salvataggio da programma"
         End If
 
-        X_S_Cabril(18) = "SOAPBOX: Fields Qrg-Band-Mode-Date-Time-User-Rst-Prg-Call-Rst-Code"
+        X_S_Cabril(19) = "SOAPBOX: Fields Qrg-Band-Mode-Date-Time-User-Rst-Prg-Call-Rst-Code"
 
         ' Log Hunt
 
         sw = File.CreateText(X_Percorso)
         ' The upper bound must match the last filled index of X_S_Cabril.
-        For xc = 0 To 18
+        For xc = 0 To 19
             sw.WriteLine(X_S_Cabril(xc))
         Next
         sw.WriteLine(" ")
@@ -304,6 +304,8 @@ Module Mod_Save_Log
             X_Num = X_Num + 1
 
         End While
+        Rd.Close()
+        X_Con_Dbg.Close()
 
         sw.WriteLine("END-OF-LOG:")
         sw.Close()
