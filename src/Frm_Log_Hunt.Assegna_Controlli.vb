@@ -171,12 +171,12 @@ Partial Public Class Frm_Log_Hunt
                 lbl_ann_Hu.Text = X_Row_Old(14)
                 Txt_Fl.Text = X_Row_Old(15)
 
-                Dim X_Spl_31() As String
-                ' The stored frequency must contain a dot. Without one, X_Spl_31(1) does not exist
+                Dim X_Spl_Qrg() As String
+                ' The stored frequency must contain a dot. Without one, X_Spl_Qrg(1) does not exist
                 ' and the load stops with an exception.
-                X_Spl_31 = Split(X_Row_Old(16), ".")
-                Txt_Qrg_K.Text = X_Spl_31(1)
-                lbl_Mh.Text = X_Spl_31(0)
+                X_Spl_Qrg = Split(X_Row_Old(16), ".")
+                Txt_Qrg_K.Text = X_Spl_Qrg(1)
+                lbl_Mh.Text = X_Spl_Qrg(0)
                 Txt_Note.Text = X_Row_Old(17)
 
                 Txt_Qth.Text = X_Row_Old(18)
@@ -356,7 +356,7 @@ Partial Public Class Frm_Log_Hunt
         Crea_Sql(9)
         X_Cmd_C = New SqlCeCommand(X_Sql(9), X_Con_Dbl)
 
-        Dim reader1 As SqlCeDataReader
+        Dim reader_Dupe As SqlCeDataReader
 
         ' The connection is opened only when closed and is left open for the following queries.
         If X_Con_Dbl.State = ConnectionState.Closed Then
@@ -366,16 +366,16 @@ Partial Public Class Frm_Log_Hunt
 
         ' Any row returned counts as a duplicate. When several rows match, X_Log_Num_Err ends up
         ' holding the LOG_QSO_PROG of the last one read.
-        reader1 = X_Cmd_C.ExecuteReader()
-        While reader1.Read
+        reader_Dupe = X_Cmd_C.ExecuteReader()
+        While reader_Dupe.Read
 
             X_Error = True
             X_Err_Num = 1
-            X_Log_Num_Err = CInt((reader1("LOG_QSO_PROG")).ToString)
+            X_Log_Num_Err = CInt((reader_Dupe("LOG_QSO_PROG")).ToString)
             X_Dupe = True
 
         End While
-        reader1.Close()
+        reader_Dupe.Close()
 
     End Sub
 
@@ -409,7 +409,7 @@ Partial Public Class Frm_Log_Hunt
 
 
     Private Sub Calcola_Score()
-        Dim reader2 As SqlCeDataReader
+        Dim reader_Score As SqlCeDataReader
         Dim X_Tot As String = "0"
 
         Crea_Sql(12)
@@ -419,13 +419,13 @@ Partial Public Class Frm_Log_Hunt
             X_Con_Dbl.Open()
 
         End If
-        reader2 = X_Cmd.ExecuteReader()
+        reader_Score = X_Cmd.ExecuteReader()
 
-        While reader2.Read
-            X_Tot = (reader2("X_TOT")).ToString
+        While reader_Score.Read
+            X_Tot = (reader_Score("X_TOT")).ToString
 
         End While
-        reader2.Close()
+        reader_Score.Close()
 
         ' An empty or missing total counts as zero, so CInt is never called on "".
         If X_Tot = "0" Or X_Tot = "" Then

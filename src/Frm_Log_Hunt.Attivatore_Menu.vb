@@ -1,5 +1,4 @@
 Imports System.Data.SqlServerCe
-Imports MyResources = Cota_2023.My.Resources.Resources
 
 Partial Public Class Frm_Log_Hunt
     Inherits System.Windows.Forms.Form
@@ -323,7 +322,7 @@ Partial Public Class Frm_Log_Hunt
                 ' Str puts a leading space before positive numbers, hence Trim. With X_Lang_Value
                 ' 0 the key is "String286", with 1 it is "String287", so each language's text must
                 ' sit at 286 plus its language value.
-                lbl_Avv_Hu.Text = MyResources.ResourceManager.GetString("String" & Trim(Str(286 + X_Lang_Value))) 'Riga eliminata
+                lbl_Avv_Hu.Text = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(286 + X_Lang_Value))) 'Riga eliminata
                 Btn_Ann.Enabled = False                              'Disabilita l'aggiornamento
             Else                                                    'Altrimenti
                 lbl_Avv_Hu.Text = ""                                 'Azzera la label

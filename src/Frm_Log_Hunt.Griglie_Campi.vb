@@ -143,7 +143,7 @@ Partial Public Class Frm_Log_Hunt
 
     End Sub
 
-    Private Sub txt_Qrg_Ch_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Qrg_K.KeyPress
+    Private Sub Txt_Qrg_K_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Txt_Qrg_K.KeyPress
         Dim Asci As Int16
         e.KeyChar = UCase(e.KeyChar)
         Asci = Microsoft.VisualBasic.Asc(e.KeyChar)
@@ -205,7 +205,7 @@ Partial Public Class Frm_Log_Hunt
 
     End Sub
 
-    Private Sub txt_Qrg_Ch_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Qrg_K.TextChanged
+    Private Sub Txt_Qrg_K_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Txt_Qrg_K.TextChanged
 
     End Sub
 

@@ -6,13 +6,13 @@ Module Mod_Strok
     ''' </summary>
     Sub Control_Strok(X_Sc As String)
 
-        Dim X_Count As Integer = 0, f As String = "", ua As Integer, ub As Integer
+        Dim X_Count As Integer = 0, X_Char As String = "", X_Ind As Integer, ub As Integer
 
         X_Stroke = False
 
-        For ua = 0 To X_Sc.Length - 1
-            f = X_Sc.Substring(ua, 1)
-            If f = "/" Then
+        For X_Ind = 0 To X_Sc.Length - 1
+            X_Char = X_Sc.Substring(X_Ind, 1)
+            If X_Char = "/" Then
                 X_Count = X_Count + 1
                 X_Stroke = True
             End If

@@ -37,7 +37,7 @@ Module Qrz
                 X_Err_Qrz = True
                 ' Str puts a leading space before positive numbers and Trim removes it, so 113
                 ' plus offset 0 looks up "String113".
-                X_Err_St_Qrz = My.Resources.ResourceManager.GetString("String" & Trim(Str(113 + X_Lang_Value)))
+                X_Err_St_Qrz = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(113 + X_Lang_Value)))
                 Exit Sub
             End If
 
@@ -63,7 +63,7 @@ Module Qrz
             If X_Strm IsNot Nothing Then X_Strm.Close()
             MessageBox.Show(ex.Message, "XML Error")
             X_Err_Qrz = True
-            X_Err_St_Qrz = My.Resources.ResourceManager.GetString("String" & Trim(Str(114 + X_Lang_Value)))
+            X_Err_St_Qrz = My.Resources.Resources.ResourceManager.GetString("String" & Trim(Str(114 + X_Lang_Value)))
             Return
 
         End Try
