@@ -11,9 +11,6 @@ Partial Public Class Frm_Log_Hunt
             X_Log_Ins(i) = ""
         Next
 
-        For k = 0 To 15
-        Next
-
         ' The X_Ins_Null branch writes fixed literal values in place of the form fields and skips
         ' Rimpiazza.
         If X_Ins_Null = True Then
@@ -371,7 +368,7 @@ Partial Public Class Frm_Log_Hunt
 
             X_Error = True
             X_Err_Num = 1
-            X_Log_Num_Err = CInt((reader_Dupe("LOG_QSO_PROG")).ToString)
+            X_Log_Num_Err = (reader_Dupe("LOG_QSO_PROG")).ToString
             X_Dupe = True
 
         End While
@@ -381,10 +378,8 @@ Partial Public Class Frm_Log_Hunt
 
     Private Sub Legge_Country(ByVal X_Ri As String)
         Dim reader_Country As SqlCeDataReader
-        Dim SqlString As String
 
-        SqlString = "SELECT * FROM TAB_DXCC WHERE PREF_ID = @PREF_ID"
-        X_Cmd = New SqlCeCommand(SqlString, X_Con_Dbl)
+        X_Cmd = New SqlCeCommand("SELECT * FROM TAB_DXCC WHERE PREF_ID = @PREF_ID", X_Con_Dbl)
         ' A Nothing prefix is sent as an empty string, so the parameter always has a value.
         X_Cmd.Parameters.AddWithValue("@PREF_ID", If(X_Ri, String.Empty))
 

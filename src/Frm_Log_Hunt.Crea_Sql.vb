@@ -10,7 +10,6 @@ Partial Public Class Frm_Log_Hunt
     ''' back.
     ''' </summary>
     Private Sub Dgv_Time_H_CellClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Dgv_Time_H.CellClick
-        Dim X_Column As Integer = Me.Dgv_Time_H.CurrentCell.ColumnIndex
         X_Val_H = Me.Dgv_Time_H.CurrentCell.Value
         Me.Dgv_Time_H.Visible = False
         Me.Lbl_H_L.Text = X_Val_H
@@ -68,7 +67,6 @@ Partial Public Class Frm_Log_Hunt
     ''' </summary>
     Private Sub Crea_Sql(ByVal X_Sc As Integer)
         'Crea stringhe SQL
-        Dim X_Indice As Integer
         Select Case X_Sc
             Case 0 'Carica Griglia
                 X_Sql(0) = "SELECT LOG_QSO_PROG,LOG_QSO_CALL,LOG_QSO_OPER,LOG_QSO_GEN,"
@@ -268,7 +266,6 @@ Partial Public Class Frm_Log_Hunt
     ''' </summary>
     Private Sub Legge_Pos()
         Dim X_Reader As SqlCeDataReader
-        Dim X_Leggi As Boolean = True
         Crea_Sql(10)
         X_Cmd = New SqlCeCommand(X_Sql(10), X_Con_Dbl)
         If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()

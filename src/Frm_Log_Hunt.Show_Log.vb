@@ -338,8 +338,6 @@ Partial Public Class Frm_Log_Hunt
         ' With no rows h is -1 and the loop does not run.
         Dim h As Integer = Dgv_Log_H.RowCount - 1
 
-        Dim X_Colore As Color
-
         For k = 0 To h
             ' Only the exact value "Y" counts as set.
             If Dgv_Log_H(14, k).Value = "Y" Then
@@ -368,7 +366,6 @@ Partial Public Class Frm_Log_Hunt
         Dim k As Integer = 0
         ' With no rows h is -1 and the loop does not run.
         Dim h As Integer = Dgv_Log_Hu_W.RowCount - 1
-        Dim X_Colore As Color
         For k = 0 To h
             If Dgv_Log_Hu_W(14, k).Value = "Y" Then
                 Dgv_Log_Hu_W.Rows(k).DefaultCellStyle.BackColor = Color.Yellow

@@ -442,8 +442,6 @@ Public Class Frm_Regist
 
     Private Sub Legge_Qrz()
 
-        Dim X_Sql As String
-
         X_Error = True
 
         ' An empty search box leaves X_Error True without going online.
@@ -475,8 +473,7 @@ Public Class Frm_Regist
         Txt_Country.Text = X_QH_Str(7)
 
         'Legge Generazione in DataBase
-        X_Sql = "SELECT NOME,GEN_COD,LANG_VAL FROM TAB_OPE WHERE NOME LIKE @NOME "
-        X_Cmd = New SqlCeCommand(X_Sql, X_Con_Dbl)
+        X_Cmd = New SqlCeCommand("SELECT NOME,GEN_COD,LANG_VAL FROM TAB_OPE WHERE NOME LIKE @NOME ", X_Con_Dbl)
         ' A Nothing name becomes an empty string, so the parameter always has a value.
         X_Cmd.Parameters.AddWithValue("@NOME", If(X_QH_Str(1), ""))
         If X_Con_Dbl.State = ConnectionState.Closed Then X_Con_Dbl.Open()
@@ -542,7 +539,6 @@ Public Class Frm_Regist
     Private Sub Legge_Pos()
 
         Dim X_Reader As SqlCeDataReader
-        Dim X_Assegnato As Boolean = True
 
         Call Crea_Sql(10)
         X_Cmd = New SqlCeCommand(X_Sql(10), X_Con_Dbb)

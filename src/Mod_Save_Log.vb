@@ -88,10 +88,9 @@ Module Mod_Save_Log
         End While
 
         X_Con_Dbg.Close()
-        Dim x_64 As Boolean = False, x_Bit As String, ua As Integer
+        Dim x_Bit As String
 
-        x_64 = Environment.Is64BitOperatingSystem
-        If x_64 = True Then
+        If Environment.Is64BitOperatingSystem Then
             x_Bit = 64
         Else
             x_Bit = 32
@@ -101,7 +100,7 @@ Module Mod_Save_Log
         X_Dat_Str(35) = My.User.Name
         X_Dat_Str(36) = "S.O. Ver. " & Str(x_Bit) & " Bit  "
         X_Dat_Str(37) = My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor & "." _
-                      & CInt(My.Application.Info.Version.MinorRevision) & " Build " & My.Application.Info.Version.Build
+                      & My.Application.Info.Version.MinorRevision & " Build " & My.Application.Info.Version.Build
         X_Dat_Str(38) = X_Agg_Num
 
     End Sub
@@ -114,16 +113,8 @@ Module Mod_Save_Log
     Public Sub Save_Cabrillo()
 
         Dim X_Sp_Log As String
-        Dim X_Sx, X_No_Sign As String
 
         Frm_Main.Legge_Log_In_Uso()
-
-        Dim ua As Integer
-        Dim X_Data(10) As String
-
-        X_Sp_Log = X_Ope_Use
-        X_Sx = X_Call_Use
-        X_No_Sign = X_Sx.Replace("/", "-")
 
         X_Sp_Log = X_Log_Name_Use
         Select Case X_Log_Tipe
@@ -215,19 +206,17 @@ Module Mod_Save_Log
     ''' </summary>
     Private Sub Scrive_Record_Cabri()
 
-        Dim X_Num As Integer, X_Field(18) As String, X_DwY() As String, Y_Field As String, Rd As SqlCeDataReader
+        Dim X_Field(18) As String, X_DwY() As String, Y_Field As String, Rd As SqlCeDataReader
         Dim sw As StreamWriter
 
         sw = File.AppendText(X_Percorso)
         ReDim X_DwY(3)
 
-        X_Num = 1
         X_Field(0) = "QSO: " & vbTab
         Crea_Sql(2)
 
         X_Cmd = New SqlCeCommand(X_Sql(2), X_Con_Dbg)
         X_Cmd.Parameters.AddWithValue("@Call_Use", If(X_Call_Use, ""))
-        Dim ua As Integer
 
         If X_Con_Dbg.State = ConnectionState.Closed Then
             X_Con_Dbg.Open()
@@ -301,7 +290,6 @@ Module Mod_Save_Log
 
             sw.WriteLine(Y_Field)
             Y_Field = ""
-            X_Num = X_Num + 1
 
         End While
         Rd.Close()
@@ -312,8 +300,6 @@ Module Mod_Save_Log
 
     End Sub
     Private Sub Crea_Sql(X_Sc As Integer)
-
-        Dim ua As Integer, ub As Integer
 
         Select Case X_Sc
 

@@ -6,7 +6,7 @@ Module Mod_Strok
     ''' </summary>
     Sub Control_Strok(X_Sc As String)
 
-        Dim X_Count As Integer = 0, X_Char As String = "", X_Ind As Integer, ub As Integer
+        Dim X_Count As Integer = 0, X_Char As String = "", X_Ind As Integer
 
         X_Stroke = False
 
@@ -22,9 +22,6 @@ Module Mod_Strok
 
             X_Stroke_Num = X_Count
             X_Call_R = Split(X_Sc, "/")
-
-            For ub = 0 To UBound(X_Call_R)
-            Next
 
         Else
             X_Stroke_Num = 0
