@@ -316,10 +316,11 @@ Partial Public Class Frm_Log_Hunt
             Asci = 47
         End If
 
-        ' A slash is taken only after the first character. X_Str_Num counts the slashes typed, and
+        ' A slash is taken only after the first character. X_Str_Num counts the slashes in the box, and
         ' once it reaches 2 every further slash is dropped. A slash straight after another slash
         ' is also dropped, because X_Last_Char is kept by the TextChanged handler.
         If Asci = 47 And txt_Cerc_Hu.TextLength > 0 Then
+            X_Str_Num = txt_Cerc_Hu.Text.Split("/"c).Length - 1
             If X_Str_Num = 2 Then
                 Asci = 0
                 e.KeyChar = Chr(Asci)

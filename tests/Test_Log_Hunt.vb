@@ -67,6 +67,7 @@ Public Class Test_Log_Hunt
     Public Sub Find_finds_the_activator_after_a_slash_and_warns_of_unknown_calls_and_duplicates()
         Esegui(Sub()
                    Attivatore("IQ1AAA")
+                   Attivatore("IQ1BBB")
                    Dim F As Frm_Log_Hunt = Apri_Log()
                    Trova(F, "IQ1AAA/P")
                    Assert.Equal(1, X_Stroke_Num)
@@ -82,6 +83,12 @@ Public Class Test_Log_Hunt
                    Trova(F, "IK9ZZZ")
                    Assert.Equal("Attivatore non trovato", F.lbl_Avv_Hu.Text)
                    Assert.False(F.btn_Sav_Hu.Enabled)
+
+                   ' A third call still takes its slash, but not a third one in the same call.
+                   F.btn_Clea_Hu.PerformClick()
+                   Trova(F, "IQ1BBB/P//X/")
+                   Assert.Equal("IQ1BBB/P/X", F.txt_Cerc_Hu.Text)
+                   Assert.True(F.btn_Sav_Hu.Enabled)
                End Sub)
     End Sub
 
