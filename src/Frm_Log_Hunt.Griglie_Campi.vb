@@ -325,7 +325,6 @@ Partial Public Class Frm_Log_Hunt
                 Asci = 0
                 e.KeyChar = Chr(Asci)
             Else
-                X_Str_Num = X_Str_Num + 1
                 If X_Last_Char = "/" Then Asci = 0
                 e.KeyChar = Chr(Asci)
                 Exit Sub
